@@ -53,9 +53,7 @@ Public Class Form1
         Dim heisei As Integer, gengo As String, nenHenkan As Integer, maeCnt As Integer
         Dim gengoChk As Boolean
         gengoChk = False
-        ' Takes the first four characters of today's date as the current year, so it relies on a
-        ' date format that starts with the four-digit year.
-        maeCnt = Mid(Today, 1, 4)
+        maeCnt = Year(Today)
         gengo = gengoComboBox.Text
         If warekiTextBox.Text = "元" Then
             nendo = 1
@@ -115,7 +113,7 @@ Public Class Form1
         Dim i As Integer, nenHenkan As Integer
         Dim setteiNen As Integer, gengo As String
         Dim maeCnt As Integer
-        maeCnt = Mid(Today, 1, 4)
+        maeCnt = Year(Today)
         setteiNen = Val(seirekiTextBox.Text)
         If setteiNen < 1573 Then
             MsgBox("対応範囲は1573年以降です。")
