@@ -83,8 +83,8 @@ Public Class Form1
             End If
         Next i
         'dbrecordが平成のあたりでは年号がのっていないので計算で算出
-        If gengo = "平成" Then
-            ' Heisei years are computed, not looked up, e.g. Heisei 17 gives 17 + 1988 = 2005.
+        If gengo = "平成" And nendo <= 31 Then
+            ' Heisei years are computed, not looked up, e.g. Heisei 17 gives 17 + 1988 = 2005; Heisei ended in its year 31.
             nenHenkan = nendo + 1988
             wsTextBox.Text = Str(nenHenkan)
             wsNenMae.Text = CStr(maeCnt - Int(wsTextBox.Text))
@@ -118,9 +118,15 @@ Public Class Form1
         If setteiNen < 1573 Then
             MsgBox("対応範囲は1573年以降です。")
         ElseIf setteiNen > 2005 Then
-            ' Years after 2005 skip the table, e.g. 2010 becomes Heisei 2010 - 1988 = 22.
+            ' Years after 2005 skip the table, e.g. 2010 becomes Heisei 2010 - 1988 = 22,
+            ' and 2019, in which Reiwa began, names it; later years are Reiwa, e.g. 2026 - 2018 = 8.
             nenHenkan = setteiNen - 1988
             swTextBox.Text = "平成" & CStr(nenHenkan) & "年"
+            If setteiNen = 2019 Then
+                swTextBox.Text = swTextBox.Text & "(令和元年)"
+            ElseIf setteiNen > 2019 Then
+                swTextBox.Text = "令和" & CStr(setteiNen - 2018) & "年"
+            End If
             swNenMae.Text = CStr(maeCnt - setteiNen)
         Else
             For i = 1 To 500

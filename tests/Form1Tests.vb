@@ -59,6 +59,7 @@ Public Class Form1Tests
             Assert.Equal("2018", Trim(Box(form, "wsTextBox").Text))
             Assert.Equal(CStr(Year(Today) - 2018), Box(form, "wsNenMae").Text)
             Assert.True(Wareki(form, "慶応", "5"))
+            Assert.True(Wareki(form, "平成", "32"))
             Assert.Equal("2018", Trim(Box(form, "wsTextBox").Text))
         End Using
     End Sub
@@ -79,8 +80,12 @@ Public Class Form1Tests
             Assert.Equal("慶応4年(明治元年)", Box(form, "swTextBox").Text)
             Enter(form, "seirekiTextBox", "2010")
             Assert.Equal("平成22年", Box(form, "swTextBox").Text)
+            Enter(form, "seirekiTextBox", "2019")
+            Assert.Equal("平成31年(令和元年)", Box(form, "swTextBox").Text)
+            Enter(form, "seirekiTextBox", "2026")
+            Assert.Equal("令和8年", Box(form, "swTextBox").Text)
             Assert.True(Enter(form, "seirekiTextBox", "1500"))
-            Assert.Equal("平成22年", Box(form, "swTextBox").Text)
+            Assert.Equal("令和8年", Box(form, "swTextBox").Text)
         End Using
     End Sub
 End Class
