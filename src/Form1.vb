@@ -49,8 +49,8 @@ Public Class Form1
         End If
     End Sub
     Function wsConvert()
-        Dim nendo As Integer, i As Integer, hantei As Boolean
-        Dim heisei As Integer, gengo As String, nenHenkan As Integer, maeCnt As Integer
+        Dim nendo As Integer, i As Integer
+        Dim gengo As String, nenHenkan As Integer, maeCnt As Integer
         Dim gengoChk As Boolean
         gengoChk = False
         maeCnt = Year(Today)
