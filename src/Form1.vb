@@ -41,7 +41,7 @@ Public Class Form1
         FileClose(1)
     End Sub
     Private Sub warekiTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles warekiTextBox.KeyPress
-        If e.KeyChar = Chr(&HD) Then
+        If e.KeyChar = ControlChars.Cr Then
             If warekiTextBox.Text = "元" Or Val(warekiTextBox.Text) > 0 Then
                 wsConvert()
                 e.Handled = True
@@ -102,7 +102,7 @@ Public Class Form1
         swTextBox.Text = ""
     End Function
     Private Sub seirekiTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles seirekiTextBox.KeyPress
-        If e.KeyChar = Chr(&HD) And Val(seirekiTextBox.Text) > 0 Then
+        If e.KeyChar = ControlChars.Cr And Val(seirekiTextBox.Text) > 0 Then
             swConvert()
             e.Handled = True
         End If
