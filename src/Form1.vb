@@ -72,12 +72,12 @@ Public Class Form1
                 ' row just before that era's year 2, whose dbGengo2 names the new era.
                 If nendo = 1 And dbRecord(i).dbNen = 2 Then
                     wsTextBox.Text = CStr(dbRecord(i - 1).dbSeireki)
-                    wsNenMae.Text = CStr(maeCnt - Int(wsTextBox.Text))
+                    wsNenMae.Text = CStr(maeCnt - dbRecord(i - 1).dbSeireki)
                     Exit Function
                 End If
                 If dbRecord(i).dbNen = nendo Then
                     wsTextBox.Text = CStr(dbRecord(i).dbSeireki)
-                    wsNenMae.Text = CStr(maeCnt - Int(wsTextBox.Text))
+                    wsNenMae.Text = CStr(maeCnt - dbRecord(i).dbSeireki)
                     Exit Function
                 End If
             End If
@@ -87,7 +87,7 @@ Public Class Form1
             ' Heisei years are computed, not looked up, e.g. Heisei 17 gives 17 + 1988 = 2005; Heisei ended in its year 31.
             nenHenkan = nendo + 1988
             wsTextBox.Text = Str(nenHenkan)
-            wsNenMae.Text = CStr(maeCnt - Int(wsTextBox.Text))
+            wsNenMae.Text = CStr(maeCnt - nenHenkan)
             Exit Function
         End If
         ' An era name absent from the table gives no message.
